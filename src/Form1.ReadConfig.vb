@@ -40,7 +40,16 @@ Partial Public Class Form1
         If Not tb_BorgFoldersDest Is Nothing Then tb_BorgFoldersDest.Text = settings.BorgDestination
     End Sub
 
-    Private Sub btnLoadConfig_Click(sender As Object, e As EventArgs)
+    ''' <summary>
+    ''' Reads Settings.xml from the current folder, the same relative path that Form1_Load looks for.
+    ''' </summary>
+    Private Function LoadAppSettings() As AppSettings
+        Using reader As New StreamReader("Settings.xml")
+            Return CType(New XmlSerializer(GetType(AppSettings)).Deserialize(reader), AppSettings)
+        End Using
+    End Function
+
+    Private Sub btnLoadConfig_Click(sender As Object, e As EventArgs) Handles btnLoadConfig.Click
 
         ' Any error from LoadConfig is swallowed here. Controls already filled before the failure
         ' keep their new values, and the rest keep their old ones.

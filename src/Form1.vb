@@ -19,7 +19,7 @@ Partial Public Class Form1
 #Region "New Form Load"
 
     Public Sub New()
-
+        InitializeComponent()
     End Sub
 
 
@@ -30,6 +30,7 @@ Partial Public Class Form1
         Try
             'Check to see if XML file exists.
             Dim xmlFileExists As Boolean = File.Exists("Settings.xml")
+            If Not xmlFileExists Then xmlCreate()
 
         Catch ex As Exception
 
@@ -37,8 +38,10 @@ Partial Public Class Form1
     End Sub
 #End Region
 
+    ' Writes Settings.xml with every setting as an empty element, in the form LoadAppSettings reads.
     Sub xmlCreate()
-
+        xElement = New XElement("AppSettings", From p In GetType(AppSettings).GetProperties() Select New XElement(p.Name))
+        xElement.Save("Settings.xml")
     End Sub
 #Region "Keepass"
 
